@@ -23,6 +23,7 @@ Partial Class listForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.contentText = New System.Windows.Forms.TextBox
+        Me.emojiButton = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
         'contentText
@@ -33,12 +34,21 @@ Partial Class listForm
         Me.contentText.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.contentText.TabIndex = 0
         '
+        'emojiButton
+        '
+        Me.emojiButton.Dock = System.Windows.Forms.DockStyle.Top
+        Me.emojiButton.Name = "emojiButton"
+        Me.emojiButton.TabIndex = 1
+        Me.emojiButton.Text = "絵文字"
+        Me.emojiButton.UseVisualStyleBackColor = True
+        '
         'listForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(400, 300)
         Me.Controls.Add(Me.contentText)
+        Me.Controls.Add(Me.emojiButton)
         Me.Name = "listForm"
         Me.Text = "Mymixi"
         Me.ResumeLayout(False)
@@ -46,4 +56,5 @@ Partial Class listForm
 
     End Sub
     Friend WithEvents contentText As System.Windows.Forms.TextBox
+    Friend WithEvents emojiButton As System.Windows.Forms.Button
 End Class

@@ -2,6 +2,9 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
 
+' Mono's Windows Forms is not safe with forms made on two threads at once.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class EmojiTests
     ''' <summary>Shows listForm and opens the picker with its button, as the user does.</summary>
     Private Shared Function OpenPicker(ByVal text As String) As Global.Mymixi.emoji
